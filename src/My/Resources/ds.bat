@@ -1,0 +1,1 @@
+WSCRIPT ds.vbs
